@@ -1,0 +1,4 @@
+Partial Public Class frmICSSAR
+    Inherits System.Windows.Forms.Form
+
+End Class
