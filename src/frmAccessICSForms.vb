@@ -458,8 +458,8 @@ Public Class frmAccessICSForms
     ''' when HelpExists is True.
     ''' </summary>
     Private Sub btnHelpInitializeIncident_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpForm.Click
-        Form.CreateControl()
-        Help.ShowHelp(Form, ApplicationFolder & HelpFileName, "mnuICSforms.htm")
+        Globals.Form.CreateControl()
+        Help.ShowHelp(Globals.Form, ApplicationFolder & HelpFileName, "mnuICSforms.htm")
     End Sub
 
     ''' <summary>

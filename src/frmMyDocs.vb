@@ -64,6 +64,8 @@ Public Class frmMyDocs
         ' description.
         lvwForms.Sorting = SortOrder.Ascending
         PopulateLVW()
+        ' Off again once filled, so rows re-added by a column sort keep the comparer's order.
+        lvwForms.Sorting = SortOrder.None
 
         lvwForms.Select()
 
@@ -316,7 +318,7 @@ Public Class frmMyDocs
             LVI = lvwForms.Items(i)
             ' Summary here holds the first-column text, which is the description, not the file
             ' summary.
-            Dim FormsString As FormsString = Nothing
+            Dim FormsString As frmAccessDOCS.FormsString = Nothing
             For ii = 0 To LVI.SubItems.Count - 1
                 Select Case ii
                     Case 0
@@ -362,11 +364,11 @@ Public Class frmMyDocs
         Dim Enumerator As System.Collections.IEnumerator = ListToSort.GetEnumerator
         i = 0
         Do While Enumerator.MoveNext
-            Dim FormsString As FormsString
-            FormsString = CType(Enumerator.Current, FormsString)
+            Dim FormsString As frmAccessDOCS.FormsString
+            FormsString = CType(Enumerator.Current, frmAccessDOCS.FormsString)
             LVI = lvwForms.Items.Add(FormsString.Summary.ToString)
 
-            FormsString = CType(Enumerator.Current, FormsString)
+            FormsString = CType(Enumerator.Current, frmAccessDOCS.FormsString)
             LVI.SubItems.Add(FormsString.FileType.ToString)
 
         Loop

@@ -71,7 +71,7 @@ Public Class frmSelectPrinter
         For Each s As String In Printing.PrinterSettings.InstalledPrinters
             Return True
         Next s
-        MsgBox("No printer detected", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Title)
+        MsgBox("No printer detected", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, Title)
         Return False
     End Function
 End Class

@@ -19,7 +19,7 @@ Public Class frmSplash
 
         intCopyrightSymbol = &HA9
         chrCopyrightSymbol = System.Convert.ToChar(intCopyrightSymbol)
-        lblCopyright.Text = "Copyright " & chrCopyrightSymbol.ToString & " 2009-2011" & ControlChars.NewLine & "Alex Sample and Jordan Example" & ControlChars.NewLine & ControlChars.NewLine & "Version " & Version & ControlChars.NewLine & VersionDate
+        lblCopyright.Text = "Copyright " & chrCopyrightSymbol.ToString & " 2009-2011" & ControlChars.NewLine & "Alex Sample and Jordan Example" & ControlChars.NewLine & ControlChars.NewLine & "Version " & Globals.Version & ControlChars.NewLine & VersionDate
 
         ' These settings replace the designer's bold, red, centred style for this label.
         lblLineFree.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

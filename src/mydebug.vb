@@ -150,7 +150,7 @@ Public Class mydebug
         End If
 
         ErrorMsg = Msg
-        Msg = Msg & "You are using " & Title & " Version " & Version & " under " & OS_Version() & "." + vbCrLf
+        Msg = Msg & "You are using " & Title & " Version " & Globals.Version & " under " & OS_Version() & "." + vbCrLf
         Msg = Msg & "You are using NET Version " & System.Environment.Version.ToString & "." + vbCrLf
 
         ' Three separate writes. str and str1 each get a leading line break, so they start on
