@@ -194,9 +194,9 @@ Partial Public Class frmICSSAR
     Private Sub mnuICSFormsAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuICSFormsAll.Click
         ' The ICSForms value passed to the constructor selects which form set frmAccessICSForms
         ' offers. The dialog is modal and takes this window's icon.
-        Dim icsForms As New frmAccessICSForms(ICSForms.All)
-        icsForms.Icon = Me.Icon
-        icsForms.ShowDialog()
+        Dim icsFormsAll As New frmAccessICSForms(ICSForms.All)
+        icsFormsAll.Icon = Me.Icon
+        icsFormsAll.ShowDialog()
     End Sub
 
     Private Sub mnuICSIC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuICSIC.Click
@@ -260,7 +260,7 @@ Partial Public Class frmICSSAR
     End Sub
 
     Private Sub mnuPositionChecklistOSCDOC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPositionChecklistOSCDOC.Click
-        Call OpenPDFDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistOSCDOC))
+        Call OpenWordDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistOSCDOC))
     End Sub
 
     Private Sub mnuPositionChecklistPSC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPositionChecklistPSC.Click
@@ -400,7 +400,7 @@ Partial Public Class frmICSSAR
     End Sub
 
     Private Sub mnuPositionChecklistDIVSDOC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPositionChecklistDIVSDOC.Click
-        Call OpenPDFDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistDIVS))
+        Call OpenWordDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistDIVSDOC))
     End Sub
 
     Private Sub mnuPositionChecklistSTAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPositionChecklistSTAM.Click

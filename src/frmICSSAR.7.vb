@@ -132,6 +132,10 @@ Partial Public Class frmICSSAR
         ProcessStart("http://saraz.org/")
     End Sub
 
+    Private Sub mnuNORVAREX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNORVAREX.Click
+        ProcessStart("http://www.norvarex.org/")
+    End Sub
+
     Private Sub mnuDocuments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDocuments.Click
         ' Each documents item opens frmAccessDOCS modally with one ICSForms value; only that
         ' argument differs between the handlers. The dialog takes the main window's icon.
@@ -350,7 +354,7 @@ Partial Public Class frmICSSAR
     ''' </summary>
     Private Sub CheckForUpdates(ByVal blnStartup As Boolean)
         ' A Version that is not a plain number skips the network request entirely.
-        If Not (IsNumber(Version)) Then
+        If Not (IsNumber(Globals.Version)) Then
             If Not blnStartup Then MsgBox("This is a special version. Cannot check for update.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Title)
             Exit Sub
         End If
@@ -368,8 +372,8 @@ Partial Public Class frmICSSAR
         ' Versions compare as decimal numbers, not part by part. "2.10" reads as 2.1, so it counts
         ' as older than "2.9".
         Dim LatestVersion As Double = CDbl(strLatestVersion)
-        Dim CurrentVersion As Double = CDbl(Version)
-        Dim strMessage As String = "Your version of ICS-SAR: " & Version & "." & vbCr
+        Dim CurrentVersion As Double = CDbl(Globals.Version)
+        Dim strMessage As String = "Your version of ICS-SAR: " & Globals.Version & "." & vbCr
         strMessage = strMessage & "Latest version of ICS-SAR: " & strLatestVersion & "." & vbCr
         ' A local version equal to or higher than the published one counts as current.
         If LatestVersion <= CurrentVersion Then
@@ -443,7 +447,7 @@ Partial Public Class frmICSSAR
 
     Private Sub mnuSendEmailToICSSARAuthor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSendEmailToICSSARAuthor.Click
         ' The email subject includes the running Version.
-        Call Email.Open("author@mail.example", "ICS-SAR - Version " & Version, "")
+        Call Email.Open("author@mail.example", "ICS-SAR - Version " & Globals.Version, "")
     End Sub
 
     ' We still have to provide a Help.ShowHelp for the browser to access files outside of the included directortory.
@@ -642,12 +646,12 @@ ByVal e As System.EventArgs) Handles mnuICSWheelIC.Click
         If IsConnectionAvailable() Then
             mnuCheckForUpdates.Enabled = True
             mnuSendEmailToICSSARAuthor.Enabled = True
-            mnuSARAZ.Enabled = True
+            mnuNORVAREX.Enabled = True
         Else
             ' When offline, both the update check and the email item are disabled.
             mnuCheckForUpdates.Enabled = False
             mnuSendEmailToICSSARAuthor.Enabled = False
-            mnuSARAZ.Enabled = False
+            mnuNORVAREX.Enabled = False
         End If
     End Sub
     Private Sub mnuHistoryOfChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHistoryOfChanges.Click

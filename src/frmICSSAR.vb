@@ -201,6 +201,7 @@ Partial Public Class frmICSSAR
     Friend WithEvents mnuClueManager As System.Windows.Forms.MenuItem
     Friend WithEvents mnuICSSOFR As System.Windows.Forms.MenuItem
     Friend WithEvents mnuSARAZ As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuNORVAREX As System.Windows.Forms.MenuItem
     Friend WithEvents mnuICSIC As System.Windows.Forms.MenuItem
     Friend WithEvents mnuSARTCards As System.Windows.Forms.MenuItem
     Friend WithEvents mnuWC3 As System.Windows.Forms.MenuItem

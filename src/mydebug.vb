@@ -346,7 +346,7 @@ Public Class mydebug
             End Select
         Catch
             ' The code is only displayed. The caller just receives an empty string.
-            ApiError = GetLastError()
+            ApiError = Runtime.InteropServices.Marshal.GetLastWin32Error()
             MessageBox.Show(ApiError.ToString)
             Return String.Empty
         End Try

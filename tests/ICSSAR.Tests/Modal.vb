@@ -11,8 +11,8 @@ Friend Module Modal
 
     ''' <summary>
     ''' Runs the call. Each modal window that opens meanwhile is answered, in order, by clicking
-    ''' its button captioned with the next answer ("OK" once the answers run out). Returns the
-    ''' text each window showed.
+    ''' its button captioned with the next answer ("OK" once the answers run out), or closed when
+    ''' it has no such button. Returns the text each window showed.
     ''' </summary>
     Function Answer(ByVal Program As Action, ByVal ParamArray Answers() As String) As List(Of String)
         Dim Said As New List(Of String)
@@ -25,7 +25,7 @@ Friend Module Modal
                     Done.Add(Window)
                     Said.Add(Window.Text & ": " & Shown(Window))
                     Dim Caption As String = If(Said.Count <= Answers.Length, Answers(Said.Count - 1), "OK")
-                    Press(Window, Caption)
+                    If Not Press(Window, Caption) Then Window.Close()
                     Exit For
                 Next
             End Sub
@@ -41,25 +41,29 @@ Friend Module Modal
     ''' <summary>
     ''' The message of a message box, or the texts of a dialog's controls.
     ''' </summary>
-    Private Function Shown(ByVal Window As Form) As String
+    Private Function Shown(ByVal Window As Control) As String
         Dim Field As FieldInfo = Window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If Field IsNot Nothing Then Return CStr(Field.GetValue(Window))
         Dim Texts As New List(Of String)
         For Each Item As Control In Window.Controls
-            Texts.Add(Item.Text)
+            Texts.Add(Item.Text & " | " & Shown(Item))
         Next
         Return String.Join(" | ", Texts)
     End Function
 
-    Private Sub Press(ByVal Window As Control, ByVal Caption As String)
+    ''' <summary>
+    ''' Clicks the button with the caption; False when the window has none.
+    ''' </summary>
+    Private Function Press(ByVal Window As Control, ByVal Caption As String) As Boolean
         For Each Item As Control In Window.Controls
             If TypeOf Item Is Button AndAlso Item.Text.Replace("&", "") = Caption Then
                 CType(Item, Button).PerformClick()
-                Return
+                Return True
             End If
-            Press(Item, Caption)
+            If Press(Item, Caption) Then Return True
         Next
-    End Sub
+        Return False
+    End Function
 
     ''' <summary>
     ''' Points the program at the test's output folder, where the build put its documents.
