@@ -3,12 +3,16 @@
 ''' </summary>
 Public Class MainWindowTests
 
-    Private Shared Function StartMainWindow(ByRef Said As List(Of String)) As frmICSSAR
+    ''' <summary>
+    ''' Starts the main window as Sub Main does, answering No to the download of the later
+    ''' version the web stand-in offers, OK to the XP question and I Understand to the splash.
+    ''' </summary>
+    Friend Shared Function StartMainWindow(ByRef Said As List(Of String)) As frmICSSAR
         UseOutputFolder()
         ' As Sub Main does before it runs the main window.
         Assert.False(Initial.DLLsMissing())
         Dim Main As New frmICSSAR
-        Said = Answer(Sub() Main.Show(), "OK", "I Understand and Agree")
+        Said = Answer(Sub() Main.Show(), "No", "OK", "I Understand and Agree")
         Return Main
     End Function
 
@@ -16,10 +20,11 @@ Public Class MainWindowTests
     Public Sub StartAsksAboutXPShowsTheSplashThenTheMainWindowWithMyDocsReady()
         Dim Said As List(Of String) = Nothing
         Using Main As frmICSSAR = StartMainWindow(Said)
-            Assert.Equal(2, Said.Count)
-            Assert.Contains("This computer is not a Windows XP machine", Said(0))
-            Assert.StartsWith("ICS-SAR: ", Said(1))
-            Assert.Contains("Version 0.11" & ControlChars.NewLine & "Monday, May 30, 2011", Said(1))
+            Assert.Equal(3, Said.Count)
+            Assert.Contains("A later version of ICS-SAR is available.", Said(0))
+            Assert.Contains("This computer is not a Windows XP machine", Said(1))
+            Assert.StartsWith("ICS-SAR: ", Said(2))
+            Assert.Contains("Version 0.11" & ControlChars.NewLine & "Monday, May 30, 2011", Said(2))
             Assert.True(Main.Visible)
             Assert.Same(Main, Globals.mfrmICSSAR)
             Assert.True(Main.mnuMyDocs.Enabled)
