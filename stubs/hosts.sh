@@ -9,7 +9,7 @@ here="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
 for key in .pdf .doc .docx .xls .txt; do mkdir -p "/etc/mono/registry/ClassesRoot/$key"; done
 if command -v cupsd >/dev/null; then
   pgrep -x cupsd >/dev/null || cupsd
-  for try in 1 2 3 4 5 6 7 8 9 10; do lpstat -r >/dev/null 2>&1 && break; sleep 1; done
+  for try in 1 2 3 4 5 6 7 8 9 10; do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 1; done
   lpstat -p PDF >/dev/null 2>&1 || { lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd; lpadmin -d PDF; }
 fi
 dotnet build "$here/web/Web.vbproj" -v q -nologo >/dev/null
