@@ -229,7 +229,7 @@ Public Class mydebug
 
     ''' <summary>
     ''' Returns an OS name followed by version, build and service pack text. If a call throws, it
-    ''' shows GetLastError's code and returns an empty string. Majors other than 4, 5 and 6, and
+    ''' shows the last Win32 error code and returns an empty string. Majors other than 4, 5 and 6, and
     ''' product types or minors that no Case matches, reach the end and return Nothing. The
     ''' Win32Windows branch also returns Nothing when it matches no Case.
     ''' </summary>
