@@ -1,5 +1,6 @@
 ''' <summary>
-''' The start's check for the files the program needs beside it.
+''' The start's check for the files the program needs beside it, and the bug report its exception
+''' handlers make.
 ''' </summary>
 Public Class StartTests
 
@@ -20,6 +21,18 @@ Public Class StartTests
         Assert.Single(Said)
         Assert.Contains("because the file '" & Folder & "IC/ExpectationsCommand.pdf' is missing.", Said(0))
         Directory.Delete(Folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub BugReportIsWrittenToTheDesktopAndShown()
+        Dim BugFile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "ICSSARBugReport.txt")
+        If File.Exists(BugFile) Then File.Delete(BugFile)
+        Dim Said As List(Of String) = Answer(Sub() mydebug.m("Test failure", "at the test", False))
+        Assert.Contains("Sorry, you have uncovered a bug in ICS-SAR.", Said.Last())
+        Assert.Contains("You can carry on using ICS-SAR.", Said.Last())
+        Dim Report As String = File.ReadAllText(BugFile)
+        Assert.Contains("You are using ICS-SAR Version 0.11", Report)
+        Assert.EndsWith(vbCrLf & "Test failure" & vbCrLf & "at the test", Report)
     End Sub
 
 End Class
