@@ -118,7 +118,7 @@ Public Class frmAddForms
         Dim CopyFile As String = CombinePathAndBaseFileName(AddFormsFolderPath, Entries(lstDocs.SelectedIndex).Split(ControlChars.Tab)(0))
         Entries.RemoveAt(lstDocs.SelectedIndex)
         File.WriteAllLines(AddFormsPathAndFilename, Entries)
-        If File.Exists(CopyFile) Then File.Delete(CopyFile)
+        If FileExists(CopyFile) Then File.Delete(CopyFile)
         ListEntries()
     End Sub
 
