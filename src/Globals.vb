@@ -31,7 +31,7 @@ Public Class StringManipulation
     ' this function checks to see if the given number is a natural number
     ' that is a string that contains no trailing text or leading of trailing whitespace
     Public Shared Function IsNaturalNumber(ByVal strNumber As String) As Boolean
-        Dim regexAnyChars As New System.Text.RegularExpressions.Regex("[^0-9\.]") ' any character that is not a digit or period
+        Dim regexAnyChars As New System.Text.RegularExpressions.Regex("[^0-9]") ' any character that is not a digit
         ' This pattern is not anchored, so it only needs one nonzero digit somewhere. "0", "000"
         ' and the empty string fail, and leading zeros as in "007" are allowed.
         Dim regex2xZeros As New System.Text.RegularExpressions.Regex("0*[1-9][0-9]*")
@@ -87,7 +87,7 @@ Public Class StringManipulation
         ' characters and a trailing digit, for example "-5", ".5", "-.5" or "12.25".
         Dim strFloat As String = "^([-]|[.]|[-.]|[0-9])[0-9]*[.]*[0-9]+$"
         ' Whole-string integer form: one optional leading dash, then digits.
-        Dim str As String = "^([-]|[0-9])[0-9]*$" ' to find integers
+        Dim str As String = "^[-]?[0-9]+$" ' to find integers
         ' a regular expression that specifies a simple decimal
         Dim regexNumber As New _
              System.Text.RegularExpressions.Regex("(" + strFloat + ")|(" + str + ")")

@@ -31,8 +31,8 @@ Public Class MakeAcceleratorsVisible
     End Function
 
     Public Shared Function HIWORD(ByVal dw As Integer) As Short
-        If dw And &H80000000 Then Return CShort(CInt(dw \ 65535) - 1)
-        Return CShort(dw \ 65535)
+        If dw And &H80000000 Then Return CShort(dw >> 16)
+        Return CShort(dw \ 65536)
     End Function
 
     ''' <summary>
@@ -52,7 +52,7 @@ Public Class MakeAcceleratorsVisible
     Public Shared Sub Iterate(ByVal ParentControl As Control) 'this is for buttons, not menu items
         Dim ctrl As Control
         For Each ctrl In ParentControl.Controls
-            If TypeOf CObj(ctrl) Is MenuItem Then
+            If TypeOf CObj(ctrl) Is Button Then
                 ShowAccel(ctrl)
             End If
             If ctrl.Controls.Count > 0 Then
@@ -62,15 +62,16 @@ Public Class MakeAcceleratorsVisible
     End Sub
 
     ''' <summary>
-    ''' Menu overload: walks the MenuItems collection instead of Controls.
+    ''' Menu overload: walks the MenuItems collection instead of Controls. A menu item has no window
+    ''' of its own, so the accelerators are shown on the form that holds its main menu.
     ''' </summary>
     Public Shared Sub Iterate(ByVal ParentControl As MenuItem) 'this stailf is for menus only
-        Dim ctrl As Control
+        Dim ctrl As MenuItem
         For Each ctrl In ParentControl.MenuItems
-            If TypeOf CObj(ctrl) Is MenuItem Then
-                ShowAccel(ctrl)
+            If ctrl.GetMainMenu IsNot Nothing AndAlso ctrl.GetMainMenu.GetForm IsNot Nothing Then
+                ShowAccel(ctrl.GetMainMenu.GetForm)
             End If
-            If ctrl.Controls.Count > 0 Then
+            If ctrl.MenuItems.Count > 0 Then
                 Iterate(ctrl)
             End If
         Next

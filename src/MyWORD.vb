@@ -130,7 +130,7 @@ Public Class MyWORD
 
     ''' <summary>
     ''' Editor is matched case-insensitively against "word" and "txt". It sets Success to Success
-    ''' only after the launch and the attribute restore both succeed.
+    ''' once the launch succeeds.
     ''' </summary>
     Public Shared Sub OpenDocument(ByVal FullPathAndFilename As String, ByVal Editor As String) 'Editor can be "Word" or "txt"
         Dim FileAttr, FileAttrOld As FileAttribute
@@ -195,17 +195,20 @@ Public Class MyWORD
             Exit Sub
         End Try
 
-        ' The old attributes are restored as soon as Start returns, not when the editor closes.
-        ' This happens only when this method added ReadOnly.
-        If bFileAttrWasWriteProtected = False Then
-            Try
-                SetAttr(FullPathAndFilename, FileAttrOld)
-            Catch ex As Exception
-                MsgBox("Unable to set attributes", MsgBoxStyle.Critical, Title)
-                mfrmICSSAR.Show()
-                Success = MenuReturnValues.Failure
-                Exit Sub
-            End Try
+        ' The old attributes are restored when the editor closes, so it cannot save over the
+        ' template while it has it open. This happens only when this method added ReadOnly, and
+        ' only for a started program: a file handed to one already running stays read-only.
+        If bFileAttrWasWriteProtected = False AndAlso myProcess IsNot Nothing Then
+            myProcess.SynchronizingObject = mfrmICSSAR
+            myProcess.EnableRaisingEvents = True
+            AddHandler myProcess.Exited, Sub()
+                                             Try
+                                                 SetAttr(FullPathAndFilename, FileAttrOld)
+                                             Catch ex As Exception
+                                                 MsgBox("Unable to set attributes", MsgBoxStyle.Critical, Title)
+                                                 mfrmICSSAR.Show()
+                                             End Try
+                                         End Sub
         End If
 
         Success = MenuReturnValues.Success
@@ -221,6 +224,7 @@ Public Class MyWORD
         If key Is Nothing Then
             Return False
         Else
+            key.Close()
             Return True
         End If
 
@@ -235,6 +239,7 @@ Public Class MyWORD
         If key Is Nothing Then
             Return False
         Else
+            key.Close()
             Return True
         End If
 
@@ -245,6 +250,7 @@ Public Class MyWORD
         If key Is Nothing Then
             Return False
         Else
+            key.Close()
             Return True
         End If
     End Function
@@ -254,6 +260,7 @@ Public Class MyWORD
         If key Is Nothing Then
             Return False
         Else
+            key.Close()
             Return True
         End If
     End Function
@@ -263,6 +270,7 @@ Public Class MyWORD
         If key Is Nothing Then
             Return False
         Else
+            key.Close()
             Return True
         End If
     End Function

@@ -452,7 +452,7 @@ Public Class frmAccessDOCS
             Case Globals.ICSForms.OPBD
                 ReDim Me.GenericPDF(Me.OPBDICSPDF.Length - 1)
                 For i As Integer = 0 To Me.OPBDICSPDF.Length - 1
-                    Me.GenericPDF(i) = Me.FinanceICSPDF(i)
+                    Me.GenericPDF(i) = Me.OPBDICSPDF(i)
                 Next
                 ReDim Me.GenericDocs(Me.OPBDICSDocs.Length - 1)
                 For i As Integer = 0 To Me.OPBDICSDocs.Length - 1
@@ -482,9 +482,9 @@ Public Class frmAccessDOCS
         ' afterwards keeps that order but stops the control from re-sorting. UpdateFormsByColumn
         ' relies on this when it re-adds rows in descending order.
         Me.lvwForms.Sorting = SortOrder.None
-        ' This needs at least one row. If a role's lists match no file that is present, or name
-        ' only DOC entries when Word is absent, the list is empty and Items(0) fails.
-        Me.lvwForms.Items(0).Selected = True
+        ' If a role's lists match no file that is present, or name only DOC entries when Word is
+        ' absent, the list is empty and nothing is selected.
+        If Me.lvwForms.Items.Count > 0 Then Me.lvwForms.Items(0).Selected = True
         Me.lvwForms.Select()
         Me.DoClick()
 
@@ -627,7 +627,7 @@ Public Class frmAccessDOCS
             End If
         Next i
         For j As Integer = 0 To NumberOfFilesDOC - 1
-            If FilesDOC(j).Description = Description Then
+            If FilesDOC(j).Description = Description And Me.lvwForms.SelectedItems(0).SubItems(1).Text = "DOC" Then
                 Me.rtbForms.Text = FilesDOC(j).Summary
                 Me.btnEdit.Enabled = False
                 If WordExists Then Me.btnEdit.Enabled = True
@@ -640,11 +640,11 @@ Public Class frmAccessDOCS
     End Sub
 
     ''' <summary>
-    ''' SelectedItems(0) throws when no row is selected, so callers rely on a row already being
-    ''' selected. DoOpenClick instead checks the count.
+    ''' With no row selected, as in an empty list, nothing changes.
     ''' </summary>
     Private Sub DoClick()
         Dim Description As String
+        If Me.lvwForms.SelectedItems.Count = 0 Then Exit Sub
 
         Description = Me.lvwForms.SelectedItems(0).Text
         If (Description = "") Or (Description.Length = 0) Then Exit Sub
@@ -703,13 +703,13 @@ Public Class frmAccessDOCS
     End Sub
 
     ''' <summary>
-    ''' Searches FilesDOC before FilesPDF and returns the first match, so a description found in
-    ''' both arrays always opens the DOC file. Returns vbNullString when nothing matches, and
-    ''' EditTextAndICS then opens nothing.
+    ''' Searches FilesDOC, for a row listed as DOC, before FilesPDF and returns the first match, so
+    ''' a description found in both arrays opens the file of the selected row's format. Returns
+    ''' vbNullString when nothing matches, and EditTextAndICS then opens nothing.
     ''' </summary>
     Private Function GetICSOrTextFileName(ByVal Description As String) As String
         For j As Integer = 0 To NumberOfFilesDOC - 1
-            If FilesDOC(j).Description = Description Then
+            If FilesDOC(j).Description = Description And Me.lvwForms.SelectedItems(0).SubItems(1).Text = "DOC" Then
                 Return Me.FilesDOC(j).FileName
             End If
         Next j
@@ -824,8 +824,8 @@ Public Class frmAccessDOCS
         Me.lvwForms.Update()
         Me.lvwForms.Focus()
         ' The previous selection is lost when the list is re-sorted. The first row is selected and
-        ' its summary shown.
-        Me.lvwForms.Items(0).Selected = True
+        ' its summary shown, when there is one.
+        If Me.lvwForms.Items.Count > 0 Then Me.lvwForms.Items(0).Selected = True
         Me.lvwForms.Select()
         Me.DoClick()
 
@@ -1094,9 +1094,11 @@ Public Class frmAccessDOCS
 
         Me.lvwForms.EndUpdate()
         Me.lvwForms.Update()
-        Me.lvwForms.EnsureVisible(0)
-        ' As in Load, a filter that yields no row leaves Items(0) with nothing to select.
-        Me.lvwForms.Items(0).Selected = True
+        ' As in Load, a filter that yields no row leaves nothing to show or select.
+        If Me.lvwForms.Items.Count > 0 Then
+            Me.lvwForms.EnsureVisible(0)
+            Me.lvwForms.Items(0).Selected = True
+        End If
         Me.lvwForms.Sorting = SortOrder.None
         Me.lvwForms.Select()
         Me.Text = " ICS Forms " & title

@@ -241,9 +241,9 @@ Public Class frmAccessICSForms
     ''' </summary>
     Private COMPPDF() As Integer = {18, 19}
     ''' <summary>
-    ''' Empty on purpose or not, an empty list yields a zero-length GenericPDF and an empty view.
+    ''' COST PDF entry: ICS 228 (20). COST has no DOC list; Load gives it an empty one.
     ''' </summary>
-    Private COSTPDF() As Integer = {}
+    Private COSTPDF() As Integer = {20}
     ''' <summary>
     ''' GSUL PDF entries: ICS 218 (43) and its instructions (44). GSUL has no DOC list; Load gives
     ''' it an empty one.
@@ -707,9 +707,6 @@ Public Class frmAccessICSForms
                 Next i
                 PopulateLVWGeneric()
             Case Globals.ICSForms.COST
-                ' COSTPDF is empty, so this is ReDim GenericPDF(-1), a zero-length array, and the
-                ' COST view opens with no rows. The Items.Count test below then leaves nothing
-                ' selected and DoClick returns at once, so the description pane stays blank.
                 ReDim GenericPDF(COSTPDF.Length - 1)
                 For i As Integer = 0 To COSTPDF.Length - 1
                     GenericPDF(i) = COSTPDF(i)
@@ -1134,8 +1131,8 @@ Public Class frmAccessICSForms
         lvwForms.Update()
         lvwForms.Focus()
         ' Selecting the first row and calling DoClick shows its summary and sets the Open button
-        ' for the new first row.
-        lvwForms.Items.Item(0).Selected = True
+        ' for the new first row; an empty list leaves nothing selected.
+        If lvwForms.Items.Count > 0 Then lvwForms.Items.Item(0).Selected = True
         lvwForms.Select()
         DoClick()
     End Sub
@@ -1933,7 +1930,7 @@ Public Class frmAccessICSForms
         lvwForms.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {ColumnHeader1, ColumnHeader2, ColumnHeader3})
         ' Copies the caller's lists into GenericPDF and GenericDocs, the fields PopulateLVWGeneric
         ' reads, and leaves the CM arrays unchanged. An empty list here gives a zero-length array,
-        ' as in Load's COST case.
+        ' as in Load's COST case for its DOC list.
         ReDim GenericPDF(listPDF.Length - 1)
         For i As Integer = 0 To listPDF.Length - 1
             GenericPDF(i) = listPDF(i)
@@ -1945,8 +1942,10 @@ Public Class frmAccessICSForms
         PopulateLVWGeneric()
         lvwForms.EndUpdate()
         lvwForms.Update()
-        lvwForms.EnsureVisible(0)
-        lvwForms.Items.Item(0).Selected = True
+        If lvwForms.Items.Count > 0 Then
+            lvwForms.EnsureVisible(0)
+            lvwForms.Items.Item(0).Selected = True
+        End If
         lvwForms.Sorting = System.Windows.Forms.SortOrder.None
         lvwForms.Select()
         Me.Text = " ICS Forms " & title

@@ -19,11 +19,11 @@ Public Class frmFAQs
 	End Enum
 	''' <summary>
 	''' Parallel arrays: q(i) is shown with a(i). They are kept as fields so a font change can
-	''' redraw the same content. They stay Nothing for CommandAndGeneralStaff, which no Fill method
+	''' redraw the same content. They stay empty for CommandAndGeneralStaff, which no Fill method
 	''' handles.
 	''' </summary>
-	Private q() As String
-	Private a() As String
+	Private q() As String = {}
+	Private a() As String = {}
 
 	''' <summary>
 	''' With no subject given, _SubjectType keeps its default, ClueManager, so Load shows the Clue

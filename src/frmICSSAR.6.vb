@@ -630,10 +630,12 @@ Partial Public Class frmICSSAR
                 ' Process.Start returns once the program is started and does not wait for it to
                 ' exit.
                 Process.Start(SARTPath)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
+            Finally
                 ' Restoring the saved directory keeps later relative-path lookups in this program
                 ' pointing where they did before the launch.
                 IO.Directory.SetCurrentDirectory(tempinitialdirectory)
-            Catch ex As Exception
             End Try
         End If
     End Sub

@@ -61,7 +61,7 @@ Partial Public Class frmICSSAR
 
     ''' <summary>
     ''' Handles both Clue Manager menu items. Any failure while switching folders or starting the
-    ''' program ends in the empty Catch, with no message.
+    ''' program is shown, and the old folder is put back.
     ''' </summary>
     Private Sub mnuRunClueManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRunClueManager.Click, mnuRunClueManager1.Click
         Dim strMessage As String = "You are about to open Clue Manager, " & _
@@ -79,8 +79,10 @@ Partial Public Class frmICSSAR
             ' away because Process.Start does not wait for the program.
             Directory.SetCurrentDirectory(strClueManagerFolder)
             Process.Start(StartUpPath)
-            Directory.SetCurrentDirectory(strOldFolder)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
+        Finally
+            Directory.SetCurrentDirectory(strOldFolder)
         End Try
     End Sub
 
@@ -123,8 +125,10 @@ Partial Public Class frmICSSAR
             Directory.SetCurrentDirectory(strSARWinCASIEFolder)
 
             Process.Start(StartUpPath)
-            Directory.SetCurrentDirectory(strOldFolder)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
+        Finally
+            Directory.SetCurrentDirectory(strOldFolder)
         End Try
     End Sub
 
@@ -370,9 +374,9 @@ Partial Public Class frmICSSAR
             Exit Sub
         End If
         ' Versions compare as decimal numbers, not part by part. "2.10" reads as 2.1, so it counts
-        ' as older than "2.9".
-        Dim LatestVersion As Double = CDbl(strLatestVersion)
-        Dim CurrentVersion As Double = CDbl(Globals.Version)
+        ' as older than "2.9". Val reads the dot as the decimal point whatever the locale.
+        Dim LatestVersion As Double = Val(strLatestVersion)
+        Dim CurrentVersion As Double = Val(Globals.Version)
         Dim strMessage As String = "Your version of ICS-SAR: " & Globals.Version & "." & vbCr
         strMessage = strMessage & "Latest version of ICS-SAR: " & strLatestVersion & "." & vbCr
         ' A local version equal to or higher than the published one counts as current.
@@ -413,7 +417,7 @@ Partial Public Class frmICSSAR
         ' and "5." do not.
         patternPreDecimal = "^([-]|[.]|[-.]|[0-9])[0-9]*[.]*[0-9]+$"
         ' Covers whole numbers with an optional leading minus, so "5" and "-12" match here.
-        patternPostDecimal = "^([-]|[0-9])[0-9]*$"
+        patternPostDecimal = "^[-]?[0-9]+$"
         ' Each alternative has its own ^ and $, so the whole string must match one of them.
         pattern = "(" + patternPreDecimal + ")|(" + patternPostDecimal + ")"
         sStandalone = pattern
@@ -427,13 +431,12 @@ Partial Public Class frmICSSAR
         Dim NetCon As Net.WebClient = New Net.WebClient
         Try
 
-            Dim re As StreamReader
             Dim content As String
-            re = New StreamReader(NetCon.OpenRead("http://updates.example/Documents/ICSSARVersion.txt"))
-            ' ReadToEnd returns the whole file, including any trailing line break. IsNumber
-            ' rejects line breaks, so the version file must hold the number and nothing else.
-            content = re.ReadToEnd()
-            re.Close()
+            Using re As New StreamReader(NetCon.OpenRead("http://updates.example/Documents/ICSSARVersion.txt"))
+                ' ReadToEnd returns the whole file, including any trailing line break. IsNumber
+                ' rejects line breaks, so the version file must hold the number and nothing else.
+                content = re.ReadToEnd()
+            End Using
             'The content of the text file will be present in content
             'variable and returned to the calling form
             Return content
@@ -442,6 +445,8 @@ Partial Public Class frmICSSAR
             ' At startup the failure is silent.
             If Not blnStartup Then MsgBox(Err.Description)
             Return Nothing
+        Finally
+            NetCon.Dispose()
         End Try
     End Function
 

@@ -69,7 +69,8 @@ Public Class frmMyDocs
 
         lvwForms.Select()
 
-        lvwForms.Items(0).Selected = True
+        ' Entries of a type whose program is missing are not listed, so the list can be empty.
+        If lvwForms.Items.Count > 0 Then lvwForms.Items(0).Selected = True
         DoClick()
 
     End Sub
@@ -177,6 +178,7 @@ Public Class frmMyDocs
     End Sub
     Private Sub DoClick()
         Dim FormsDescription As String
+        If lvwForms.SelectedItems.Count = 0 Then Exit Sub
         FormsDescription = lvwForms.SelectedItems(0).Text
         If FormsDescription = "" Or FormsDescription.Length = 0 Then Exit Sub
         GetSummaryFromDescription(FormsDescription)
@@ -375,8 +377,8 @@ Public Class frmMyDocs
         lvwForms.Update()
         lvwForms.Focus()
         ' The rebuilt list has no selection, so the first row is selected and its summary shown
-        ' again.
-        lvwForms.Items(0).Selected = True
+        ' again, when there is one.
+        If lvwForms.Items.Count > 0 Then lvwForms.Items(0).Selected = True
         lvwForms.Select()
         DoClick()
 

@@ -51,8 +51,8 @@ Public Class frmSelectPrinter
         Dim MyMatrix As MyMatrix
 
         MyMatrix = CType(ComboBox1.SelectedItem, MyMatrix)
-        SelectedPrinter = MyMatrix.ToString
-        ' An empty printer name counts as no printer chosen.
+        ' No selection, like an empty printer name, counts as no printer chosen.
+        If MyMatrix Is Nothing Then SelectedPrinter = "" Else SelectedPrinter = MyMatrix.ToString
         If SelectedPrinter.Length = 0 Then
             NoSelectedPrinter = True
         Else

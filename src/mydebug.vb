@@ -85,7 +85,7 @@ Public Class mydebug
     ''' </summary>
     Private Const SM_SERVERR2 As Int32 = 89
 
-    <Runtime.InteropServices.DllImport("kernel32", EntryPoint:="GetVersion")> _
+    <Runtime.InteropServices.DllImport("kernel32", EntryPoint:="GetVersionEx")> _
     Private Shared Function GetVersionAdv(ByRef lpVersionInformation As OSVERSIONINFO) As Integer
     End Function
 
@@ -253,12 +253,12 @@ Public Class mydebug
             If apiResults = PlatformID.Win32Windows Then
                 apiResults = GetVersionAdv(osInfo)
                 OSName = System.Environment.NewLine & "Version: " & osInfo.dwMajorVersion & "." & osInfo.dwMinorVersion & "." & osInfo.dwBuildNumber & System.Environment.NewLine & osInfo.szCSDVersion
-                Select Case Len(osInfo)
+                Select Case osInfo.dwMinorVersion
                     Case 0
                         Return "Windows 95" & OSName
                     Case 10
                         Return "Windows 98" & OSName
-                    Case 9
+                    Case 90
                         Return "Windows ME" & OSName
                     Case Else
                         Exit Select
@@ -330,9 +330,17 @@ Public Class mydebug
                                     End If
                             End Select
                     End Select
-                Case 6 'Vista~Server 2008
-                    ' Major 6 covers every minor version. Any product type other than workstation
-                    ' is reported as a server.
+                Case 6 'Vista~Server 2008, then 7, 8 and 8.1 with their servers
+                    ' Minor 0 is Vista or Server 2008. Any product type other than workstation is
+                    ' reported as a server.
+                    Select Case osInfoEx.dwMinorVersion
+                        Case 1
+                            Return If(osInfoEx.wProductType = WinPlatform.VER_NT_WORKSTATION, "Windows 7", "Windows Server 2008 R2") & OSName
+                        Case 2
+                            Return If(osInfoEx.wProductType = WinPlatform.VER_NT_WORKSTATION, "Windows 8", "Windows Server 2012") & OSName
+                        Case 3
+                            Return If(osInfoEx.wProductType = WinPlatform.VER_NT_WORKSTATION, "Windows 8.1", "Windows Server 2012 R2") & OSName
+                    End Select
                     If osInfoEx.wProductType = WinPlatform.VER_NT_WORKSTATION Then      'work station
                         If (osInfoEx.wSuiteMask And WinSuiteMask.VER_SUITE_PERSONAL) = WinSuiteMask.VER_SUITE_PERSONAL Then
                             Return "Windows Vista (Home Premium, Home Basic, or Home Ultimate) Edition" & OSName

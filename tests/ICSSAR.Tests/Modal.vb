@@ -12,10 +12,13 @@ Friend Module Modal
     ''' <summary>
     ''' Runs the call. Each modal window that opens meanwhile is answered, in order, by clicking
     ''' its button captioned with the next answer ("OK" once the answers run out), or closed when
-    ''' it has no such button. Returns the text each window showed.
+    ''' it has no such button. Returns the text each window showed, and throws the first exception
+    ''' a window reported to Application.ThreadException, as Mono does with one thrown in Load.
     ''' </summary>
     Function Answer(ByVal Program As Action, ByVal ParamArray Answers() As String) As List(Of String)
         Dim Said As New List(Of String)
+        Dim Failure As Exception = Nothing
+        Dim Report As New ThreadExceptionEventHandler(Sub(Sender, E) If Failure Is Nothing Then Failure = E.Exception)
         Dim Done As New HashSet(Of Form)
         Dim Clock As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler Clock.Tick,
@@ -30,11 +33,14 @@ Friend Module Modal
                 Next
             End Sub
         Clock.Start()
+        AddHandler Application.ThreadException, Report
         Try
             Program()
         Finally
             Clock.Stop()
+            RemoveHandler Application.ThreadException, Report
         End Try
+        If Failure IsNot Nothing Then Throw New InvalidOperationException("A window failed", Failure)
         Return Said
     End Function
 
