@@ -26,7 +26,7 @@ Public Class MakeAcceleratorsVisible
     End Sub
 
     Public Shared Function LOWORD(ByVal dw As Integer) As Short
-        If dw And &H8000 Then Return CShort(&H8000 Or (dw And &H7FFF))
+        If dw And &H8000 Then Return CShort(&HFFFF8000 Or (dw And &H7FFF))
         Return CShort(dw And &HFFFF)
     End Function
 

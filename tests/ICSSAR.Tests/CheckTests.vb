@@ -19,6 +19,7 @@ Public Class CheckTests
                 MakeAcceleratorsVisible.Iterate(Item)
             Next
         End Using
+        Assert.Equal(CShort(-32767), MakeAcceleratorsVisible.LOWORD(&H8001))
     End Sub
 
 End Class
