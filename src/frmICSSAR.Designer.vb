@@ -2,12 +2,26 @@ Imports System.Drawing.Printing
 Imports System.ComponentModel
 Imports System.Data.OleDb
 Imports System.Xml.XPath
+Imports System.io
+Imports ICSharpCode.SharpZipLib.Zip
+Imports System.Windows.Forms
+Imports System.Data.SqlClient
+Imports System.Math
+Imports ExtListView.ExtListView
 
 
 Partial Public Class frmICSSAR
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmICSSAR))

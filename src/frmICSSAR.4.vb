@@ -1,4 +1,0 @@
-Partial Public Class frmICSSAR
-    Inherits System.Windows.Forms.Form
-
-End Class
