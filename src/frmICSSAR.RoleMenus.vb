@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On 
 
-Imports ICS_SAR.Classes
 Imports ICS_SAR.MyGeneral
 Imports System.ComponentModel
 

@@ -1,7 +1,6 @@
 Imports Microsoft.Win32
 Imports System.Net.Sockets
 Imports System.Net.Mail
-Imports ICS_SAR.ExtendedListViewItemSorter
 
 Partial Public Class frmICSSAR
     Inherits System.Windows.Forms.Form
