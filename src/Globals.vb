@@ -229,7 +229,7 @@ Public Class Globals
     ''' lists, or it would hold Nothing. The array copies the strings at start-up, so reassigning
     ''' one of the fields later does not change it. Expectations itself is not in the list.
     ''' </summary>
-    Public Shared ExpectaionsAll() As String = {ExpectationsCommand, _
+    Public Shared ExpectationsAll() As String = {ExpectationsCommand, _
                                                 ExpectationsIC, _
                                                 ExpectationsSOFR, _
                                                 ExpectationsLOFR, _
@@ -274,8 +274,8 @@ Public Class Globals
     Public Shared PositionChecklistDMOBDOC As String = "DemUL_PCL.doc"
     Public Shared PositionChecklistDUL As String = "DocUL_PCL.pdf"
     Public Shared PositionChecklistDULDOC As String = "DocUL_PCL.doc"
-    Public Shared PositionChecklistSVDB As String = "SrvBD_PCL.pdf"
-    Public Shared PositionChecklistSVDBDOC As String = "SrvBD_PCL.doc"
+    Public Shared PositionChecklistSVBD As String = "SrvBD_PCL.pdf"
+    Public Shared PositionChecklistSVBDDOC As String = "SrvBD_PCL.doc"
     Public Shared PositionChecklistCOML As String = "ComUL_PCL.pdf"
     Public Shared PositionChecklistCOMLDOC As String = "ComUL_PCL.doc"
     Public Shared PositionChecklistMEDL As String = "MedUL_PCL.pdf"
@@ -338,8 +338,8 @@ Public Class Globals
                                                       PositionChecklistDMOBDOC, _
                                                       PositionChecklistDUL, _
                                                       PositionChecklistDULDOC, _
-                                                      PositionChecklistSVDB, _
-                                                      PositionChecklistSVDBDOC, _
+                                                      PositionChecklistSVBD, _
+                                                      PositionChecklistSVBDDOC, _
                                                       PositionChecklistCOML, _
                                                       PositionChecklistCOMLDOC, _
                                                       PositionChecklistMEDL, _

@@ -10,7 +10,7 @@ Public Class Initial
         If DLLMissing("ICSharpCode.SharpZipLib.dll", ApplicationFolder) Then Return True
         If DLLMissing("ExtListView.dll", ApplicationFolder) Then Return True
 
-        If AnyFilesMissing(ExpectaionsAll) Then Return True
+        If AnyFilesMissing(ExpectationsAll) Then Return True
 
         Dim strFolderDOCForms As String = CombinePathAndBaseFileName(ApplicationFolder, FolderDOCForms) ' Watch for different folders
         If DLLMissing(CombinePathAndBaseFileName(ApplicationFolder, FolderDOCForms, Acronyms), strFolderDOCForms) Then Return True

@@ -65,7 +65,7 @@ Public Class MakeAcceleratorsVisible
     ''' Menu overload: walks the MenuItems collection instead of Controls. A menu item has no window
     ''' of its own, so the accelerators are shown on the form that holds its main menu.
     ''' </summary>
-    Public Shared Sub Iterate(ByVal ParentControl As MenuItem) 'this stailf is for menus only
+    Public Shared Sub Iterate(ByVal ParentControl As MenuItem) 'this is for menus only
         Dim ctrl As MenuItem
         For Each ctrl In ParentControl.MenuItems
             If ctrl.GetMainMenu IsNot Nothing AndAlso ctrl.GetMainMenu.GetForm IsNot Nothing Then

@@ -24,12 +24,12 @@ Public Module StartModule
     Private Sub MYExceptionHandler(ByVal sender As Object, ByVal e As UnhandledExceptionEventArgs)
         Dim myException As Exception
         myException = CType(e.ExceptionObject, Exception)
-        mydebug.m(myException.Message, myException.StackTrace, True)
+        mydebug.ReportBug(myException.Message, myException.StackTrace, True)
         End
     End Sub
 
     Private Sub MYThreadHandler(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
-        mydebug.m(e.Exception.Message, e.Exception.StackTrace, True)
+        mydebug.ReportBug(e.Exception.Message, e.Exception.StackTrace, True)
         End
     End Sub
 

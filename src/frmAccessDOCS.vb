@@ -214,7 +214,7 @@ Public Class frmAccessDOCS
 
     End Sub
 
-    Private Sub btnHelpInitializeIncident_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpForm.Click
+    Private Sub btnHelpForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpForm.Click
         ' Makes sure Globals.Form has been created before it is passed as the owner of the help
         ' window.
         Globals.Form.CreateControl()
@@ -225,7 +225,7 @@ Public Class frmAccessDOCS
         Me.Close()
     End Sub
 
-    Private Sub frmAccessICSForms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAccessDOCS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.ToolTip1.SetToolTip(Me.lvwForms, "Click Item to Select." & Chr(13) & Chr(10) & "Double Click to Open.")
         ' Checked once per load. The results decide whether DOC entries are listed and whether
@@ -754,7 +754,7 @@ Public Class frmAccessDOCS
 
     Private FormsDescriptionAscending As Boolean = True
     Private FormsSummaryAscending As Boolean = True
-    Private Sub lvwStatus_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwForms.ColumnClick
+    Private Sub lvwForms_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwForms.ColumnClick
         ' The list has only these two columns.
         Select Case e.Column
             Case 0

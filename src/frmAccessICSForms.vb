@@ -457,7 +457,7 @@ Public Class frmAccessICSForms
     ''' Opens the "mnuICSforms.htm" topic of the application's help file. The button is only enabled
     ''' when HelpExists is True.
     ''' </summary>
-    Private Sub btnHelpInitializeIncident_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpForm.Click
+    Private Sub btnHelpForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpForm.Click
         Globals.Form.CreateControl()
         Help.ShowHelp(Globals.Form, ApplicationFolder & HelpFileName, "mnuICSforms.htm")
     End Sub
@@ -1031,7 +1031,7 @@ Public Class frmAccessICSForms
     ''' <summary>
     ''' Only the three columns are sortable; any other index is ignored.
     ''' </summary>
-    Private Sub lvwStatus_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwForms.ColumnClick
+    Private Sub lvwForms_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwForms.ColumnClick
         Select Case e.Column
             Case 0
                 UpdateFormsByColumn(0)

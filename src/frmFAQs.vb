@@ -397,7 +397,7 @@ Public Class frmFAQs
 		rtbFAQ.Select(0, 0)
 	End Sub
 
-	Private Sub rtbForms_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles rtbFAQ.KeyUp
+	Private Sub rtbFAQ_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles rtbFAQ.KeyUp
 		' Ctrl+D lowers the size by one point, never below MinimumFontSize; the check and the
 		' change come before any redraw, so a press at the limit leaves the text untouched.
 		If e.Control And e.KeyCode = Keys.D Then
@@ -439,11 +439,11 @@ Public Class frmFAQs
 		Try
 			Dim s As String = ConstructTitle(Text, DateAndTime)
 			s &= tbox.Text
-			Dim PrintPreviewDialog1 As New TextPrint(s)
-			PrintPreviewDialog1.DefaultPageSettings.Landscape = False
-			PrintPreviewDialog1.PrinterSettings.PrinterName = SelectedPrinter
-			PrintPreviewDialog1.Font = New Font("Arial", 10)
-			PrintPreviewDialog1.Print()
+			Dim Printout As New TextPrint(s)
+			Printout.DefaultPageSettings.Landscape = False
+			Printout.PrinterSettings.PrinterName = SelectedPrinter
+			Printout.Font = New Font("Arial", 10)
+			Printout.Print()
 		Catch ex As Exception
 			MessageBox.Show(ex.Message)
 		End Try

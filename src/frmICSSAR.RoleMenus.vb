@@ -487,11 +487,11 @@ Partial Public Class frmICSSAR
     End Sub
 
     Private Sub mnuPositionChecklistSVBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPositionChecklistSVBD.Click
-        Call OpenPDFDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistSVDB))
+        Call OpenPDFDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistSVBD))
     End Sub
 
     Private Sub mnuPositionChecklistSVBDDOC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPositionChecklistSVBDDOC.Click
-        Call OpenWordDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistSVDBDOC))
+        Call OpenWordDocument(CombinePathAndBaseFileName(ApplicationFolder, FolderIC, PositionChecklistSVBDDOC))
     End Sub
 
     Private Sub mnuPositionChecklistCOML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPositionChecklistCOML.Click

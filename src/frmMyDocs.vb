@@ -33,7 +33,7 @@ Public Class frmMyDocs
 
     End Sub
 
-    Private Sub btnHelpInitializeIncident_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpForm.Click
+    Private Sub btnHelpForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpForm.Click
         ' This makes sure the help parent control exists before it is passed to ShowHelp.
         Globals.Form.CreateControl()
         Help.ShowHelp(Globals.Form, Globals.ApplicationFolder & Globals.HelpFileName, "add.htm")
@@ -43,7 +43,7 @@ Public Class frmMyDocs
         Me.Close()
     End Sub
 
-    Private Sub frmAccessICSForms_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMyDocs_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolTip1.SetToolTip(lvwForms, String.Concat("Click Item to Select.", vbCrLf, "Double Click to Open."))
         WordExists = MyWORD.WordInstalled()
         Word2010Exists = MyWORD.Word2010Installed()
@@ -297,7 +297,7 @@ Public Class frmMyDocs
 
     End Sub
 
-    Private Sub lvwStatus_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwForms.ColumnClick
+    Private Sub lvwForms_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwForms.ColumnClick
         Select Case e.Column
             Case 0
                 UpdateFormsByColumn(0)

@@ -17,24 +17,24 @@ Public Class frmSelectPrinter
 
     Private Sub frmSelectPrinter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim s As String
-        Dim MyMatrix As MyMatrix
+        Dim Printer As PrinterEntry
         Dim DefaultPrinter As String
         Dim counter As Integer
 
-        ' Set the defaultprinter by using the defaultpQrinter property of Printdocument Class.
+        ' Set the defaultprinter by using the defaultprinter property of Printdocument Class.
         Dim doc As New Printing.PrintDocument()
         DefaultPrinter = doc.PrinterSettings.PrinterName
         ' get list of Printers
         For Each s In Printing.PrinterSettings.InstalledPrinters
-            MyMatrix = New MyMatrix(s)
-            ComboBox1.Items.Add(MyMatrix)
+            Printer = New PrinterEntry(s)
+            ComboBox1.Items.Add(Printer)
         Next s
 
         ' The combo box is Sorted, so item order differs from InstalledPrinters order. The default
         ' is searched for only after every item has been added and sorted.
         For counter = 0 To ComboBox1.Items.Count - 1
-            MyMatrix = CType(ComboBox1.Items(counter), MyMatrix)
-            If MyMatrix.ToString = DefaultPrinter Then
+            Printer = CType(ComboBox1.Items(counter), PrinterEntry)
+            If Printer.ToString = DefaultPrinter Then
                 ComboBox1.SelectedIndex = counter
             End If
         Next
@@ -48,11 +48,11 @@ Public Class frmSelectPrinter
     End Sub
 
     Private Sub btnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccept.Click
-        Dim MyMatrix As MyMatrix
+        Dim Printer As PrinterEntry
 
-        MyMatrix = CType(ComboBox1.SelectedItem, MyMatrix)
+        Printer = CType(ComboBox1.SelectedItem, PrinterEntry)
         ' No selection, like an empty printer name, counts as no printer chosen.
-        If MyMatrix Is Nothing Then SelectedPrinter = "" Else SelectedPrinter = MyMatrix.ToString
+        If Printer Is Nothing Then SelectedPrinter = "" Else SelectedPrinter = Printer.ToString
         If SelectedPrinter.Length = 0 Then
             NoSelectedPrinter = True
         Else

@@ -12,7 +12,7 @@ Public Class frmSplash
 
     End Sub
 
-    Private Sub frmSpalsh_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Display version and date in splash boxes
         Dim intCopyrightSymbol As Integer
         Dim chrCopyrightSymbol As Char
@@ -39,10 +39,10 @@ Public Class frmSplash
     End Sub
 
     ''' <summary>
-    ''' Handles btnCancel despite its name. It is also triggered by Escape, since btnCancel is the
-    ''' form's CancelButton. It ends the whole application.
+    ''' Also triggered by Escape, since btnCancel is the form's CancelButton. It ends the whole
+    ''' application.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Application.Exit()
     End Sub
 

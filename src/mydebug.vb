@@ -74,7 +74,7 @@ Public Class mydebug
         Dim lpMinimumApplicationAddress As Integer
         Dim lpMaximumApplicationAddress As Integer
         Dim dwActiveProcessorMask As Integer
-        Dim dwNumberOrfProcessors As Integer
+        Dim dwNumberOfProcessors As Integer
         Dim dwProcessorType As Integer
         Dim dwAllocationGranularity As Integer
         Dim dwReserved As Integer
@@ -86,7 +86,7 @@ Public Class mydebug
     Private Const SM_SERVERR2 As Int32 = 89
 
     <Runtime.InteropServices.DllImport("kernel32", EntryPoint:="GetVersionEx")> _
-    Private Shared Function GetVersionAdv(ByRef lpVersionInformation As OSVERSIONINFO) As Integer
+    Private Shared Function GetVersionEx(ByRef lpVersionInformation As OSVERSIONINFO) As Integer
     End Function
 
     <Runtime.InteropServices.DllImport("kernel32", EntryPoint:="GetVersionEx")> _
@@ -119,11 +119,11 @@ Public Class mydebug
 
     ''' <summary>
     ''' Builds a report with date, time, logon user, admin status, application, OS and .NET
-    ''' versions. It writes the report, str and str1 to the bug file, zips the save folder during a
+    ''' versions. It writes the report, Message and StackTrace to the bug file, zips the save folder during a
     ''' search, then shows everything. close only picks the closing sentence; this method closes
     ''' nothing.
     ''' </summary>
-    Public Shared Sub m(ByVal str As String, ByVal str1 As String, ByVal close As Boolean) 'APR 22
+    Public Shared Sub ReportBug(ByVal Message As String, ByVal StackTrace As String, ByVal close As Boolean) 'APR 22
         Dim Msg, ErrorMsg As String
         Dim user As String, admin As Boolean
         Const Vista As Integer = 6
@@ -153,11 +153,11 @@ Public Class mydebug
         Msg = Msg & "You are using " & Title & " Version " & Globals.Version & " under " & OS_Version() & "." + vbCrLf
         Msg = Msg & "You are using NET Version " & System.Environment.Version.ToString & "." + vbCrLf
 
-        ' Three separate writes. str and str1 each get a leading line break, so they start on
+        ' Three separate writes. Message and StackTrace each get a leading line break, so they start on
         ' their own lines.
         WriteToBugFile(Msg)
-        WriteToBugFile(vbCrLf & str)
-        WriteToBugFile(vbCrLf & str1)
+        WriteToBugFile(vbCrLf & Message)
+        WriteToBugFile(vbCrLf & StackTrace)
 
         If SearchInProgress Then
             Dim BugReportFullPathAndFilename As String
@@ -169,9 +169,9 @@ Public Class mydebug
         End If
 
         If close Then
-            MsgBox(Msg + vbCr + str + vbCr + str1 + vbCr + vbCr + "I will now close " & Title & ".")
+            MsgBox(Msg + vbCr + Message + vbCr + StackTrace + vbCr + vbCr + "I will now close " & Title & ".")
         Else
-            MsgBox(Msg + vbCr + str + vbCr + str1 + vbCr + vbCr + "You can carry on using " & Title & ".")
+            MsgBox(Msg + vbCr + Message + vbCr + StackTrace + vbCr + vbCr + "You can carry on using " & Title & ".")
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Public Class mydebug
             ' everything else goes to GetVersionEx.
             apiResults = Environment.OSVersion.Platform
             If apiResults = PlatformID.Win32Windows Then
-                apiResults = GetVersionAdv(osInfo)
+                apiResults = GetVersionEx(osInfo)
                 OSName = System.Environment.NewLine & "Version: " & osInfo.dwMajorVersion & "." & osInfo.dwMinorVersion & "." & osInfo.dwBuildNumber & System.Environment.NewLine & osInfo.szCSDVersion
                 Select Case osInfo.dwMinorVersion
                     Case 0

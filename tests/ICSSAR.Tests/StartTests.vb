@@ -27,7 +27,7 @@ Public Class StartTests
     Public Sub BugReportIsWrittenToTheDesktopAndShown()
         Dim BugFile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "ICSSARBugReport.txt")
         If File.Exists(BugFile) Then File.Delete(BugFile)
-        Dim Said As List(Of String) = Answer(Sub() mydebug.m("Test failure", "at the test", False))
+        Dim Said As List(Of String) = Answer(Sub() mydebug.ReportBug("Test failure", "at the test", False))
         Assert.Contains("Sorry, you have uncovered a bug in ICS-SAR.", Said.Last())
         Assert.Contains("You can carry on using ICS-SAR.", Said.Last())
         Dim Report As String = File.ReadAllText(BugFile)

@@ -3,20 +3,20 @@ Option Strict On
 ''' Wraps a name for list controls. ToString returns the name unchanged, which callers compare
 ''' against printer names.
 ''' </summary>
-Public Class MyMatrix
-    Public Property MatrixName() As String
+Public Class PrinterEntry
+    Public Property PrinterName() As String
         Get
-            Return _MatrixName
+            Return _PrinterName
         End Get
         Set(ByVal Value As String)
-            _MatrixName = Value
+            _PrinterName = Value
         End Set
     End Property
-    Private _MatrixName As String
-    Public Sub New(ByVal MatrixName As String)
-        Me.MatrixName = MatrixName
+    Private _PrinterName As String
+    Public Sub New(ByVal PrinterName As String)
+        Me.PrinterName = PrinterName
     End Sub
     Public Overrides Function ToString() As String
-        Return Me.MatrixName
+        Return Me.PrinterName
     End Function
 End Class
