@@ -21,8 +21,7 @@ Public Class MakeAcceleratorsVisible
     ''' low word and the flag UISF_HIDEACCEL in its high word. The return value is not used.
     ''' </summary>
     Public Shared Sub ShowAccel(ByVal c As Control) 'APR 26
-        Dim i As Integer
-        i = SendMessage(c.Handle, WM_CHANGEUISTATE, MAKELONG(UIS_CLEAR, UISF_HIDEACCEL), 0)
+        SendMessage(c.Handle, WM_CHANGEUISTATE, MAKELONG(UIS_CLEAR, UISF_HIDEACCEL), 0)
     End Sub
 
     Public Shared Function LOWORD(ByVal dw As Integer) As Short
@@ -40,9 +39,7 @@ Public Class MakeAcceleratorsVisible
     ''' &amp;H10000) = &amp;H20002.
     ''' </summary>
     Public Shared Function MAKELONG(ByVal wLow As Integer, ByVal wHigh As Integer) As Integer
-        Dim l As Integer
-        l = LOWORD(wLow) Or (LOWORD(wHigh) * &H10000)
-        Return l
+        Return LOWORD(wLow) Or (LOWORD(wHigh) * &H10000)
     End Function
 
     ''' <summary>
@@ -52,7 +49,7 @@ Public Class MakeAcceleratorsVisible
     Public Shared Sub Iterate(ByVal ParentControl As Control) 'this is for buttons, not menu items
         Dim ctrl As Control
         For Each ctrl In ParentControl.Controls
-            If TypeOf CObj(ctrl) Is Button Then
+            If TypeOf ctrl Is Button Then
                 ShowAccel(ctrl)
             End If
             If ctrl.Controls.Count > 0 Then

@@ -105,9 +105,8 @@ Public Class MyWORD
             MsgBox(Msg, MsgBoxStyle.Information, Title)
             Exit Sub
         End If
-        Dim myProcess As New System.Diagnostics.Process()
         Try
-            myProcess = System.Diagnostics.Process.Start(FullPathAndFilename)
+            System.Diagnostics.Process.Start(FullPathAndFilename)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
         End Try
@@ -120,9 +119,8 @@ Public Class MyWORD
             MsgBox(Msg, MsgBoxStyle.Information, Title)
             Exit Sub
         End If
-        Dim myProcess As New System.Diagnostics.Process()
         Try
-            myProcess = System.Diagnostics.Process.Start(FullPathAndFilename)
+            System.Diagnostics.Process.Start(FullPathAndFilename)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
         End Try
@@ -135,7 +133,7 @@ Public Class MyWORD
     Public Shared Sub OpenDocument(ByVal FullPathAndFilename As String, ByVal Editor As String) 'Editor can be "Word" or "txt"
         Dim FileAttr, FileAttrOld As FileAttribute
         Dim bFileAttrWasWriteProtected As Boolean
-        Dim myProcess As New System.Diagnostics.Process()
+        Dim myProcess As System.Diagnostics.Process
         Dim msg1, msg2 As String
         Dim Document As String
         Select Case Editor.ToLower

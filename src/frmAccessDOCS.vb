@@ -11,16 +11,14 @@ Public Class frmAccessDOCS
     End Structure
 
     ''' <summary>
-    ''' Each upper bound comes from the other format's count: 20 + 6 = 26 gives FilesDOC slots 0 to
-    ''' 26, and 26 - 6 = 20 gives FilesPDF slots 0 to 20. Changing either constant resizes the other
-    ''' array. The last slot of each is never set by the Initialize routines.
+    ''' VB declares an array by its upper bound, so FilesDOC has slots 0 to 26 and FilesPDF slots 0
+    ''' to 20. The last slot of each is never set by the Initialize routines.
     ''' </summary>
-    Public Shared FilesDOC(ICS_SAR.frmAccessDOCS.NumberOfFilesPDF + 6) As DOCFile
-    Public Shared FilesPDF(ICS_SAR.frmAccessDOCS.NumberOfFilesDOC - 6) As DOCFile
+    Public Shared FilesDOC(NumberOfFilesDOC) As DOCFile
+    Public Shared FilesPDF(NumberOfFilesPDF) As DOCFile
     ''' <summary>
     ''' These counts bound every loop over the tables. Every index in the role and category lists
-    ''' must be less than the matching count. CheckDOCFilesMissing uses its own fixed bounds of 19
-    ''' and 25, which must follow any change here.
+    ''' must be less than the matching count.
     ''' </summary>
     Public Const NumberOfFilesDOC As Integer = 26
     Public Const NumberOfFilesPDF As Integer = 20
@@ -227,7 +225,7 @@ Public Class frmAccessDOCS
 
     Private Sub frmAccessDOCS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.ToolTip1.SetToolTip(Me.lvwForms, "Click Item to Select." & Chr(13) & Chr(10) & "Double Click to Open.")
+        Me.ToolTip1.SetToolTip(Me.lvwForms, "Click Item to Select." & vbCrLf & "Double Click to Open.")
         ' Checked once per load. The results decide whether DOC entries are listed and whether
         ' Open is enabled for each format.
         Me.WordExists = MyWORD.WordInstalled()
@@ -247,7 +245,7 @@ Public Class frmAccessDOCS
         Select Case WhichToShow
             Case Globals.ICSForms.All
                 Me.lvwForms.ContextMenu = Me.ContextMenu1
-                Me.ToolTip1.SetToolTip(Me.lvwForms, "Click Item to Select." & Chr(13) & Chr(10) & "Double Click to Open." & Chr(13) & Chr(10) & "Right-click to filter documents.")
+                Me.ToolTip1.SetToolTip(Me.lvwForms, "Click Item to Select." & vbCrLf & "Double Click to Open." & vbCrLf & "Right-click to filter documents.")
                 PopulateLVW()
             Case Globals.ICSForms.IC
                 ReDim Me.GenericPDF(Me.ICICSPDF.Length - 1)
@@ -523,13 +521,12 @@ Public Class frmAccessDOCS
                 If j = Me.GenericPDF(i) Then
                     ' A file named in the table but missing from the documents folder raises one
                     ' message for that file and is left out of the list.
-                    TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, Me.FilesPDF(j).FileName)
+                    TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, FilesPDF(j).FileName)
                     If FileOperations.FileExists(TestFile) Then
-                        PDFLVItem = New System.Windows.Forms.ListViewItem
-                        PDFLVItem = Me.lvwForms.Items.Add(Me.FilesPDF(j).Description)
+                        PDFLVItem = Me.lvwForms.Items.Add(FilesPDF(j).Description)
                         PDFLVItem.SubItems.Add("PDF")
                     Else
-                        MsgBox("Unable to locate " & Me.FilesPDF(j).FileName, MsgBoxStyle.Exclamation, Globals.Title)
+                        MsgBox("Unable to locate " & FilesPDF(j).FileName, MsgBoxStyle.Exclamation, Globals.Title)
                     End If
                 End If
             Next
@@ -541,13 +538,12 @@ Public Class frmAccessDOCS
             For j As Integer = 0 To NumberOfFilesDOC - 1
                 For i = 0 To Me.GenericDocs.Length - 1
                     If j = Me.GenericDocs(i) Then
-                        TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, Me.FilesDOC(j).FileName)
+                        TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, FilesDOC(j).FileName)
                         If FileOperations.FileExists(TestFile) Then
-                            DOCLVItem = New System.Windows.Forms.ListViewItem
-                            DOCLVItem = Me.lvwForms.Items.Add(Me.FilesDOC(j).Description)
+                            DOCLVItem = Me.lvwForms.Items.Add(FilesDOC(j).Description)
                             DOCLVItem.SubItems.Add("DOC")
                         Else
-                            MsgBox("Unable to locate " & Me.FilesDOC(j).FileName, MsgBoxStyle.Exclamation, Globals.Title)
+                            MsgBox("Unable to locate " & FilesDOC(j).FileName, MsgBoxStyle.Exclamation, Globals.Title)
                         End If
                     End If
                 Next
@@ -566,12 +562,11 @@ Public Class frmAccessDOCS
         Dim DOCPath As String = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms)
         Dim FileName As String
 
-        ' 19 and 25 are NumberOfFilesPDF - 1 and NumberOfFilesDOC - 1 written out.
-        For i As Integer = 0 To 19                              ' check pdf documents
+        For i As Integer = 0 To NumberOfFilesPDF - 1                             ' check pdf documents
             FileName = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, FilesPDF(i).FileName)
             If Initial.DLLMissing(FileName, DOCPath) Then Return True
         Next
-        For i As Integer = 0 To 25                              ' check doc documents
+        For i As Integer = 0 To NumberOfFilesDOC - 1                             ' check doc documents
             FileName = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, FilesDOC(i).FileName)
             If Initial.DLLMissing(FileName, DOCPath) Then Return True
         Next
@@ -586,27 +581,25 @@ Public Class frmAccessDOCS
         Dim TestFile As String
 
         For i As Integer = 0 To NumberOfFilesPDF - 1                     'check for PDF files
-            TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, Me.FilesPDF(i).FileName)
+            TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, FilesPDF(i).FileName)
             If FileOperations.FileExists(TestFile) Then
                 Dim PDFLVItem As System.Windows.Forms.ListViewItem
-                PDFLVItem = New System.Windows.Forms.ListViewItem
-                PDFLVItem = Me.lvwForms.Items.Add(Me.FilesPDF(i).Description)
+                PDFLVItem = Me.lvwForms.Items.Add(FilesPDF(i).Description)
                 PDFLVItem.SubItems.Add("PDF")
             Else
-                MsgBox("Unable to locate " & Me.FilesPDF(i).FileName, MsgBoxStyle.Exclamation, Globals.Title)
+                MsgBox("Unable to locate " & FilesPDF(i).FileName, MsgBoxStyle.Exclamation, Globals.Title)
             End If
         Next i
 
         If Me.WordExists Then
             For j As Integer = 0 To NumberOfFilesDOC - 1            'check for DOC files
-                TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, Me.FilesDOC(j).FileName)
+                TestFile = FileOperations.CombinePathAndBaseFileName(Globals.ApplicationFolder, Globals.FolderDOCForms, FilesDOC(j).FileName)
                 If FileOperations.FileExists(TestFile) Then
                     Dim DOCLVItem As System.Windows.Forms.ListViewItem
-                    DOCLVItem = New System.Windows.Forms.ListViewItem
-                    DOCLVItem = Me.lvwForms.Items.Add(Me.FilesDOC(j).Description)
+                    DOCLVItem = Me.lvwForms.Items.Add(FilesDOC(j).Description)
                     DOCLVItem.SubItems.Add("DOC")
                 Else
-                    MsgBox("Unable to locate " & Me.FilesDOC(j).FileName, MsgBoxStyle.Exclamation, Globals.Title)
+                    MsgBox("Unable to locate " & FilesDOC(j).FileName, MsgBoxStyle.Exclamation, Globals.Title)
                 End If
             Next j
         End If
@@ -691,8 +684,7 @@ Public Class frmAccessDOCS
                     ' shell's default program through Process.Start. Other text files go to
                     ' MyWORD.OpenTextDocument.
                     If description.Length > 6 And description.Substring(0, 6).ToLower = "report" Then
-                        Dim objProcess As New Process
-                        objProcess = System.Diagnostics.Process.Start(FullName)
+                        System.Diagnostics.Process.Start(FullName)
                     Else
                         MyWORD.OpenTextDocument(FullName)
                     End If
@@ -710,12 +702,12 @@ Public Class frmAccessDOCS
     Private Function GetICSOrTextFileName(ByVal Description As String) As String
         For j As Integer = 0 To NumberOfFilesDOC - 1
             If FilesDOC(j).Description = Description And Me.lvwForms.SelectedItems(0).SubItems(1).Text = "DOC" Then
-                Return Me.FilesDOC(j).FileName
+                Return FilesDOC(j).FileName
             End If
         Next j
         For i As Integer = 0 To NumberOfFilesPDF - 1
             If FilesPDF(i).Description = Description Then
-                Return Me.FilesPDF(i).FileName
+                Return FilesPDF(i).FileName
             End If
         Next i
         Return vbNullString
@@ -776,9 +768,9 @@ Public Class frmAccessDOCS
             For i As Integer = 0 To LVWItem.SubItems.Count - 1
                 Select Case i
                     Case 0
-                        LLItem.Summary = CStr(LVWItem.SubItems(i).Text)
+                        LLItem.Summary = LVWItem.SubItems(i).Text
                     Case 1
-                        LLItem.FileType = CStr(LVWItem.SubItems(i).Text)
+                        LLItem.FileType = LVWItem.SubItems(i).Text
                 End Select
             Next
             LL.Add(LLItem)
@@ -817,8 +809,8 @@ Public Class frmAccessDOCS
         While LLName.MoveNext
             With Me.lvwForms.Items
                 ' Re-adding rows with Sorting at None keeps the order the comparer produced.
-                LVWItem = .Add(CType(LLName.Current, FormsString).Summary.ToString)
-                LVWItem.SubItems.Add(CType(LLName.Current, FormsString).FileType.ToString)
+                LVWItem = .Add(CType(LLName.Current, FormsString).Summary)
+                LVWItem.SubItems.Add(CType(LLName.Current, FormsString).FileType)
             End With
         End While
         Me.lvwForms.Update()
@@ -854,11 +846,11 @@ Public Class frmAccessDOCS
 
         FilesDOC(2).FileName = "Incident Response Checklist-Reese.doc"
         FilesDOC(2).Description = "Incident Response Checklist"
-        FilesDOC(2).Summary = "A two-page document written by Jordan Reese, Denali National Park and Preserve, Alaska." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A checklist of items to be performed by the IC from the moment the subject is reported missing." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Reprinted with permission."
+        FilesDOC(2).Summary = "A two-page document written by Jordan Reese, Denali National Park and Preserve, Alaska." & vbCrLf & vbCrLf & "A checklist of items to be performed by the IC from the moment the subject is reported missing." & vbCrLf & vbCrLf & "Reprinted with permission."
 
         FilesDOC(3).FileName = "sar134 CLUE LOG1.doc"
         FilesDOC(3).Description = "Clue Log Form (Word)"
-        FilesDOC(3).Summary = "Clue Log Form (SAR 134)" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This is a blank form for logging all clues. Designed by the Bay Area Search and Rescue Council (www.basarc.org), and " & "reprinted with permission."
+        FilesDOC(3).Summary = "Clue Log Form (SAR 134)" & vbCrLf & vbCrLf & "This is a blank form for logging all clues. Designed by the Bay Area Search and Rescue Council (www.basarc.org), and " & "reprinted with permission."
 
         FilesDOC(4).FileName = "agendas.doc"
         FilesDOC(4).Description = "Agendas"
@@ -926,11 +918,11 @@ Public Class frmAccessDOCS
 
         FilesDOC(20).FileName = "LPQLong.doc"
         FilesDOC(20).Description = "Lost Person Questionnaire (NPS)"
-        FilesDOC(20).Summary = "A National Park Service Form" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This is a blank Lost Person Questionnaire (sometimes called the 'long form')."
+        FilesDOC(20).Summary = "A National Park Service Form" & vbCrLf & vbCrLf & "This is a blank Lost Person Questionnaire (sometimes called the 'long form')."
 
         FilesDOC(21).FileName = "SPQ.doc"
         FilesDOC(21).Description = "Separated Party Questionnaire (NPS)"
-        FilesDOC(21).Summary = "A National Park Service Form" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This is a blank Separated Party Questionnaire form (sometimes called the 'short' or 'thumbnail' form).  Used in place of the 'long form' when a report of a missing person initially comes in.  If the person doesn't show up soon, the short form feeds into the long form."
+        FilesDOC(21).Summary = "A National Park Service Form" & vbCrLf & vbCrLf & "This is a blank Separated Party Questionnaire form (sometimes called the 'short' or 'thumbnail' form).  Used in place of the 'long form' when a report of a missing person initially comes in.  If the person doesn't show up soon, the short form feeds into the long form."
 
         FilesDOC(22).FileName = "sign-meeting.doc"
         FilesDOC(22).Description = "Signs - Meetings"
@@ -961,16 +953,16 @@ Public Class frmAccessDOCS
         FilesPDF(1).FileName = "GCP Search Mgmt Action Plan- Revised 12-24-2005.pdf"
         FilesPDF(1).Description = "Search Management Action Plan"
         FilesPDF(1).Summary = "An excellent timeline tool, developed at the Grand Canyon National Park, " & _
-        "designed to cover the Initial, Concurrent, and Successive actions of a search. " & Chr(13) & Chr(13) & _
+        "designed to cover the Initial, Concurrent, and Successive actions of a search. " & vbCr & vbCr & _
         "Reprinted with permission Casey Holloway & Robin Marsh - All Rights Reserved."
 
         FilesPDF(2).FileName = "sar134 CLUE LOG1.pdf"
         FilesPDF(2).Description = "Clue Log Form"
-        FilesPDF(2).Summary = "Clue Log Form (SAR 134)" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This is a blank form for logging all clues. Designed by the Bay Area Search and Rescue Council (www.basarc.org), and " & "reprinted with permission."
+        FilesPDF(2).Summary = "Clue Log Form (SAR 134)" & vbCrLf & vbCrLf & "This is a blank form for logging all clues. Designed by the Bay Area Search and Rescue Council (www.basarc.org), and " & "reprinted with permission."
 
         FilesPDF(3).FileName = "sar1351 Clue Rpt form.pdf"
         FilesPDF(3).Description = "Clue Report Form"
-        FilesPDF(3).Summary = "Clue Report Form (SAR 135)" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This is a blank form for reporting individual clues. Designed by the Bay Area Search and Rescue Council (www.basarc.org), and " & "reprinted with permission."
+        FilesPDF(3).Summary = "Clue Report Form (SAR 135)" & vbCrLf & vbCrLf & "This is a blank form for reporting individual clues. Designed by the Bay Area Search and Rescue Council (www.basarc.org), and " & "reprinted with permission."
 
         FilesPDF(4).FileName = "SAR_Symb.pdf"
         FilesPDF(4).Description = "SAR Map Symbols"
@@ -1009,35 +1001,35 @@ Public Class frmAccessDOCS
 
         FilesPDF(12).FileName = "NavigationBriefing.pdf"
         FilesPDF(12).Description = "Navigation Briefing"
-        FilesPDF(12).Summary = "Navigation Information Briefing Sheet" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A one-page briefing sheet written by Quinn Harlow, Coconino County Sheriff's Office, Search and Rescue Unit, Flagstaff, Arizona." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Reprinted with permission."
+        FilesPDF(12).Summary = "Navigation Information Briefing Sheet" & vbCrLf & vbCrLf & "A one-page briefing sheet written by Quinn Harlow, Coconino County Sheriff's Office, Search and Rescue Unit, Flagstaff, Arizona." & vbCrLf & vbCrLf & "Reprinted with permission."
 
         FilesPDF(13).FileName = "heatwave.pdf"
         FilesPDF(13).Description = "Heat Wave"
-        FilesPDF(13).Summary = "Heat Wave" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A document that contains Heat Disorder Symptoms, Heat Wave Safety Tips, and a Heat Index Chart." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Produced as a cooperative effort of NOAA’s National Weather Service, the Federal Emergency Management Agency, and the American Red Cross."
+        FilesPDF(13).Summary = "Heat Wave" & vbCrLf & vbCrLf & "A document that contains Heat Disorder Symptoms, Heat Wave Safety Tips, and a Heat Index Chart." & vbCrLf & vbCrLf & "Produced as a cooperative effort of NOAA’s National Weather Service, the Federal Emergency Management Agency, and the American Red Cross."
 
         FilesPDF(14).FileName = "windchill.pdf"
         FilesPDF(14).Description = "Windchill"
-        FilesPDF(14).Summary = "Windchill" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A windchill chart produced by NOAA’s National Weather Service." & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+        FilesPDF(14).Summary = "Windchill" & vbCrLf & vbCrLf & "A windchill chart produced by NOAA’s National Weather Service." & vbCrLf & vbCrLf
 
         FilesPDF(15).FileName = "TAF 2005.pdf"
         FilesPDF(15).Description = "Task Assignment Form"
-        FilesPDF(15).Summary = "Task Assignment Form" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A SAR team assignment and debriefing form from Virginia Search & Rescue Council Inc., included with permission from Jamie Corwin." & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+        FilesPDF(15).Summary = "Task Assignment Form" & vbCrLf & vbCrLf & "A SAR team assignment and debriefing form from Virginia Search & Rescue Council Inc., included with permission from Jamie Corwin." & vbCrLf & vbCrLf
 
         FilesPDF(16).FileName = "Incident Response Checklist-Reese.pdf"
         FilesPDF(16).Description = "Incident Response Checklist"
-        FilesPDF(16).Summary = "A two-page document written by Jordan Reese, Denali National Park and Preserve, Alaska." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A checklist of items to be performed by the IC from the moment the subject is reported missing." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Reprinted with permission."
+        FilesPDF(16).Summary = "A two-page document written by Jordan Reese, Denali National Park and Preserve, Alaska." & vbCrLf & vbCrLf & "A checklist of items to be performed by the IC from the moment the subject is reported missing." & vbCrLf & vbCrLf & "Reprinted with permission."
 
         FilesPDF(17).FileName = "MapDatums.pdf"
         FilesPDF(17).Description = "Information On Map Datums"
-        FilesPDF(17).Summary = "Map Datums For SAR Planning and Operations" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A one-page document written by Quinn Harlow, Coconino County Sheriff's Office, Search and Rescue Unit, Flagstaff, Arizona." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Discusses Finding Map or GPS Datums; Common Datums; and Maps, Datums, and SAR Resources." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Reprinted with permission."
+        FilesPDF(17).Summary = "Map Datums For SAR Planning and Operations" & vbCrLf & vbCrLf & "A one-page document written by Quinn Harlow, Coconino County Sheriff's Office, Search and Rescue Unit, Flagstaff, Arizona." & vbCrLf & vbCrLf & "Discusses Finding Map or GPS Datums; Common Datums; and Maps, Datums, and SAR Resources." & vbCrLf & vbCrLf & "Reprinted with permission."
 
         FilesPDF(18).FileName = "NavigationInfo.pdf"
         FilesPDF(18).Description = "Navigation Information"
-        FilesPDF(18).Summary = "Navigation Information for SAR Planners and SAR Field Operations" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "A one-page document written by Quinn Harlow, Coconino County Sheriff's Office, Search and Rescue Unit, Flagstaff, Arizona." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Summarizes common map and GPS coordinate formats." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Reprinted with permission."
+        FilesPDF(18).Summary = "Navigation Information for SAR Planners and SAR Field Operations" & vbCrLf & vbCrLf & "A one-page document written by Quinn Harlow, Coconino County Sheriff's Office, Search and Rescue Unit, Flagstaff, Arizona." & vbCrLf & vbCrLf & "Summarizes common map and GPS coordinate formats." & vbCrLf & vbCrLf & "Reprinted with permission."
 
         FilesPDF(19).FileName = "ICS2010Comments.pdf"
         FilesPDF(19).Description = "Comments on the 2010 ICS Forms"
-        FilesPDF(19).Summary = "A three-page document written by Riley Stanton." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Attempts to summarize the changes between the old ICS Forms and the new 2010 ICS Forms."
+        FilesPDF(19).Summary = "A three-page document written by Riley Stanton." & vbCrLf & vbCrLf & "Attempts to summarize the changes between the old ICS Forms and the new 2010 ICS Forms."
 
 
     End Sub

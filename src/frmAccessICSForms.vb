@@ -771,7 +771,7 @@ Public Class frmAccessICSForms
                     ' Each file is checked at fill time; a missing file gets a message and no row,
                     ' so it can never be selected or opened.
                     If FileExists(TextFile) Then
-                        Dim lvwitem As New ListViewItem
+                        Dim lvwitem As ListViewItem
                         ' Items.Add creates the row with the Description as its text, and the two
                         ' SubItems.Add calls fill Title and Prepared By. This order must match the
                         ' three column headers.
@@ -794,7 +794,7 @@ Public Class frmAccessICSForms
                     If i = GenericDocs(j) Then
                         TextFile = CombinePathAndBaseFileName(ApplicationFolder, FolderICSForms, ICSFilesDOC(i).FileName)
                         If FileExists(TextFile) Then
-                            Dim lvwitem As New ListViewItem
+                            Dim lvwitem As ListViewItem
                             lvwitem = lvwForms.Items.Add(ICSFilesDOC(i).Description)
                             lvwitem.SubItems.Add(ICSFilesDOC(i).Title)
                             lvwitem.SubItems.Add(ICSFilesDOC(i).FilledBy)
@@ -838,7 +838,7 @@ Public Class frmAccessICSForms
         For i As Integer = 0 To NumberOfICSFilesPDF - 1
             TextFile = CombinePathAndBaseFileName(ApplicationFolder, FolderICSForms, ICSFilesPDF(i).FileName)
             If FileExists(TextFile) Then
-                Dim lvwitem As New ListViewItem
+                Dim lvwitem As ListViewItem
                 lvwitem = lvwForms.Items.Add(ICSFilesPDF(i).Description)
                 lvwitem.SubItems.Add(ICSFilesPDF(i).Title)
                 lvwitem.SubItems.Add(ICSFilesPDF(i).FilledBy)
@@ -850,7 +850,7 @@ Public Class frmAccessICSForms
             For i As Integer = 0 To NumberOfICSFilesDOC - 1
                 TextFile = CombinePathAndBaseFileName(ApplicationFolder, FolderICSForms, ICSFilesDOC(i).FileName)
                 If FileExists(TextFile) Then
-                    Dim lvwitem As New ListViewItem
+                    Dim lvwitem As ListViewItem
                     lvwitem = lvwForms.Items.Add(ICSFilesDOC(i).Description)
                     lvwitem.SubItems.Add(ICSFilesDOC(i).Title)
                     lvwitem.SubItems.Add(ICSFilesDOC(i).FilledBy)
@@ -940,7 +940,6 @@ Public Class frmAccessICSForms
     ''' </summary>
     Private Sub EditTextAndICS(ByVal description As String)
         Dim strFileName As String, TextFile As String, Extension As String
-        Dim objProcess As System.Diagnostics.Process
         strFileName = GetICSOrTextFileName(description)
         ' In VB, comparing a String with Nothing using <> treats Nothing as an empty string, so a
         ' name that GetICSOrTextFileName could not find and an empty name are both rejected here.
@@ -956,8 +955,7 @@ Public Class frmAccessICSForms
                 OpenWordDocument(TextFile)
             ElseIf Extension = "txt" Then
                 If (description.Length > 6) And (description.Substring(0, 6).ToLower = "report") Then
-                    objProcess = New System.Diagnostics.Process()
-                    objProcess = System.Diagnostics.Process.Start(TextFile)
+                    System.Diagnostics.Process.Start(TextFile)
                 Else
                     OpenTextDocument(TextFile)
                 End If
@@ -1120,12 +1118,10 @@ Public Class frmAccessICSForms
         Dim li As System.Collections.IEnumerator
         li = arraylist.GetEnumerator
         While li.MoveNext
-            ' Sorting has been None since Load, so rows stay in ArrayList order. Each field goes
-            ' through ToString, so every row must have all three columns filled; a Nothing field
-            ' would throw here.
-            lvwitems = lvwForms.Items.Add(DirectCast((li.Current), FormsString).Summary.ToString)
-            lvwitems.SubItems.Add(DirectCast((li.Current), FormsString).FileType.ToString)
-            lvwitems.SubItems.Add(DirectCast((li.Current), FormsString).FilledBy.ToString)
+            ' Sorting has been None since Load, so rows stay in ArrayList order.
+            lvwitems = lvwForms.Items.Add(DirectCast(li.Current, FormsString).Summary)
+            lvwitems.SubItems.Add(DirectCast(li.Current, FormsString).FileType)
+            lvwitems.SubItems.Add(DirectCast(li.Current, FormsString).FilledBy)
         End While
 
         lvwForms.Update()

@@ -607,7 +607,7 @@ Partial Public Class frmICSSAR
     End Sub
 
     Private Sub mnuRunSARTCards_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRunSARTCards.Click
-        Dim TitleString As String, SARTPath As String
+        Dim TitleString As String
         Dim tempinitialdirectory As String
 
         'run sart cards
@@ -617,7 +617,6 @@ Partial Public Class frmICSSAR
         If MsgBox(TitleString, MsgBoxStyle.YesNo, Title) = MsgBoxResult.Yes Then
             ' The program path and its folder come from separate globals, SARTCardsEXEFilePath and
             ' SARTCardsEXEFolder, and each is used at a different step below.
-            SARTPath = SARTCardsEXEFilePath
             Try
                 ' The current directory is saved first so it can be put back after the launch.
                 tempinitialdirectory = IO.Directory.GetCurrentDirectory
@@ -628,7 +627,7 @@ Partial Public Class frmICSSAR
                 IO.Directory.SetCurrentDirectory(SARTCardsEXEFolder)
                 ' Process.Start returns once the program is started and does not wait for it to
                 ' exit.
-                Process.Start(SARTPath)
+                Process.Start(SARTCardsEXEFilePath)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
             Finally

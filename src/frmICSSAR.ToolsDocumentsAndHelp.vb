@@ -69,16 +69,14 @@ Partial Public Class frmICSSAR
                                    " Continue?" & vbCr & vbCr
         ' Any answer other than Yes cancels.
         If MsgBox(strMessage, MsgBoxStyle.YesNo, Title) <> MsgBoxResult.Yes Then Exit Sub
-        Dim StartUpPath As String = ClueManagerEXEFilePath
-        Dim strOldFolder, strClueManagerFolder As String
+        Dim strOldFolder As String
         Try
             strOldFolder = Directory.GetCurrentDirectory()
-            strClueManagerFolder = ClueManagerEXEFolder
             ' Process.Start uses the current directory as the new program's working directory, so
             ' Clue Manager starts in its own install folder. The old directory is restored right
             ' away because Process.Start does not wait for the program.
-            Directory.SetCurrentDirectory(strClueManagerFolder)
-            Process.Start(StartUpPath)
+            Directory.SetCurrentDirectory(ClueManagerEXEFolder)
+            Process.Start(ClueManagerEXEFilePath)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
         Finally
@@ -116,15 +114,13 @@ Partial Public Class frmICSSAR
                                    "which is not part of ICS-SAR." & _
                                    " Continue?" & vbCr & vbCr
         If MsgBox(strMessage, MsgBoxStyle.YesNo, Title) <> MsgBoxResult.Yes Then Exit Sub
-        Dim StartUpPath As String = WC3EXEFilePath
-        Dim strOldFolder, strSARWinCASIEFolder As String
+        Dim strOldFolder As String
         Try
             strOldFolder = Directory.GetCurrentDirectory()
-            strSARWinCASIEFolder = WC3EXEFolder
             ' This uses the same working-directory switch as the Clue Manager handler.
-            Directory.SetCurrentDirectory(strSARWinCASIEFolder)
+            Directory.SetCurrentDirectory(WC3EXEFolder)
 
-            Process.Start(StartUpPath)
+            Process.Start(WC3EXEFilePath)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
         Finally
@@ -412,16 +408,15 @@ Partial Public Class frmICSSAR
         Dim isNum1 As New Regex("[0-9]*[.][0-9]*[.][0-9]*")
         ' Two minus signs anywhere in the text, as in "1-2-3", fail the test.
         Dim isNum2 As New Regex("[0-9]*[-][0-9]*[-][0-9]*")
-        Dim patternPreDecimal, patternPostDecimal, pattern, sStandalone As [String]
+        Dim patternDecimal, patternInteger, pattern As String
         ' This pattern needs at least two characters ending in a digit. "2.5" and "-.5" match; "5"
         ' and "5." do not.
-        patternPreDecimal = "^([-]|[.]|[-.]|[0-9])[0-9]*[.]*[0-9]+$"
+        patternDecimal = "^([-]|[.]|[-.]|[0-9])[0-9]*[.]*[0-9]+$"
         ' Covers whole numbers with an optional leading minus, so "5" and "-12" match here.
-        patternPostDecimal = "^[-]?[0-9]+$"
+        patternInteger = "^[-]?[0-9]+$"
         ' Each alternative has its own ^ and $, so the whole string must match one of them.
-        pattern = "(" + patternPreDecimal + ")|(" + patternPostDecimal + ")"
-        sStandalone = pattern
-        Dim isNum3 As New Regex(sStandalone)
+        pattern = "(" + patternDecimal + ")|(" + patternInteger + ")"
+        Dim isNum3 As New Regex(pattern)
         Return Not (isNum0.IsMatch(strNumber) Or isNum1.IsMatch(strNumber) Or isNum2.IsMatch(strNumber)) And isNum3.IsMatch(strNumber)
     End Function
 

@@ -81,41 +81,36 @@ Public Class frmMyDocs
     ''' </summary>
     Private Sub PopulateLVW()
         Dim i As Integer
-        Dim LVI2, LVI3, LVI4, LVI5, LVI6 As ListViewItem
+        Dim TextItem, DOCItem, PDFItem, DOCXItem, XLSItem As ListViewItem
 
         'add SAR Forms
         For i = 0 To NumberOfAddedPDFFiles - 1
-            LVI4 = New ListViewItem
-            LVI4 = lvwForms.Items.Add(AddedPDFFiles(i).Description)
-            LVI4.SubItems.Add("PDF")
+            PDFItem = lvwForms.Items.Add(AddedPDFFiles(i).Description)
+            PDFItem.SubItems.Add("PDF")
 
         Next
         For i = 0 To NumberOfAddedTextFiles - 1
-            LVI2 = New ListViewItem
-            LVI2 = lvwForms.Items.Add(AddedTextFiles(i).Description)
-            LVI2.SubItems.Add("Text")
+            TextItem = lvwForms.Items.Add(AddedTextFiles(i).Description)
+            TextItem.SubItems.Add("Text")
         Next
         If WordExists Then
             For i = 0 To NumberOfAddedICSFiles - 1
-                LVI3 = New ListViewItem
-                LVI3 = lvwForms.Items.Add(AddedICSFiles(i).Description)
-                LVI3.SubItems.Add("DOC")
+                DOCItem = lvwForms.Items.Add(AddedICSFiles(i).Description)
+                DOCItem.SubItems.Add("DOC")
 
             Next
         End If
         If WordExists Then
             For i = 0 To NumberOfAddedDOCXFiles - 1
-                LVI5 = New ListViewItem
-                LVI5 = lvwForms.Items.Add(AddedDOCXFiles(i).Description)
-                LVI5.SubItems.Add("DOCX")
+                DOCXItem = lvwForms.Items.Add(AddedDOCXFiles(i).Description)
+                DOCXItem.SubItems.Add("DOCX")
 
             Next
         End If
         If XLSExists Then
             For i = 0 To NumberOfAddedXLSFiles - 1
-                LVI6 = New ListViewItem
-                LVI6 = lvwForms.Items.Add(AddedXLSFiles(i).Description)
-                LVI6.SubItems.Add("XLS")
+                XLSItem = lvwForms.Items.Add(AddedXLSFiles(i).Description)
+                XLSItem.SubItems.Add("XLS")
             Next
         End If
     End Sub

@@ -14,12 +14,7 @@ Public Class frmSplash
 
     Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Display version and date in splash boxes
-        Dim intCopyrightSymbol As Integer
-        Dim chrCopyrightSymbol As Char
-
-        intCopyrightSymbol = &HA9
-        chrCopyrightSymbol = System.Convert.ToChar(intCopyrightSymbol)
-        lblCopyright.Text = "Copyright " & chrCopyrightSymbol.ToString & " 2009-2011" & ControlChars.NewLine & "Alex Sample and Jordan Example" & ControlChars.NewLine & ControlChars.NewLine & "Version " & Globals.Version & ControlChars.NewLine & VersionDate
+        lblCopyright.Text = "Copyright " & ChrW(&HA9) & " 2009-2011" & ControlChars.NewLine & "Alex Sample and Jordan Example" & ControlChars.NewLine & ControlChars.NewLine & "Version " & Globals.Version & ControlChars.NewLine & VersionDate
 
         ' These settings replace the designer's bold, red, centred style for this label.
         lblLineFree.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

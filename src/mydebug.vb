@@ -126,8 +126,6 @@ Public Class mydebug
     Public Shared Sub ReportBug(ByVal Message As String, ByVal StackTrace As String, ByVal close As Boolean) 'APR 22
         Dim Msg, ErrorMsg As String
         Dim user As String, admin As Boolean
-        Const Vista As Integer = 6
-        Dim vers As String
         Msg = "Date: " & Now.ToLongDateString + vbCrLf
         Msg = Msg & "Time: " & Now.ToLongTimeString + vbCrLf
         Msg = Msg & "Sorry, you have uncovered a bug in " & Title & "." & vbCrLf & vbCrLf
