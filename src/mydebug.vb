@@ -119,9 +119,9 @@ Public Class mydebug
 
     ''' <summary>
     ''' Builds a report with date, time, logon user, admin status, application, OS and .NET
-    ''' versions. It writes the report, Message and StackTrace to the bug file, zips the save folder during a
-    ''' search, then shows everything. close only picks the closing sentence; this method closes
-    ''' nothing.
+    ''' versions. It writes the report, Message and StackTrace to the bug file, zips the save folder
+    ''' during a search, then shows everything. close only picks the closing sentence; this method
+    ''' closes nothing.
     ''' </summary>
     Public Shared Sub ReportBug(ByVal Message As String, ByVal StackTrace As String, ByVal close As Boolean) 'APR 22
         Dim Msg, ErrorMsg As String
@@ -151,8 +151,8 @@ Public Class mydebug
         Msg = Msg & "You are using " & Title & " Version " & Globals.Version & " under " & OS_Version() & "." + vbCrLf
         Msg = Msg & "You are using NET Version " & System.Environment.Version.ToString & "." + vbCrLf
 
-        ' Three separate writes. Message and StackTrace each get a leading line break, so they start on
-        ' their own lines.
+        ' Three separate writes. Message and StackTrace each get a leading line break, so they start
+        ' on their own lines.
         WriteToBugFile(Msg)
         WriteToBugFile(vbCrLf & Message)
         WriteToBugFile(vbCrLf & StackTrace)
